@@ -1,0 +1,83 @@
+' Stands in for the ASCOM Platform's ObservingConditions driver access. The weather device is a text
+' file of Name=value lines whose path is in the environment variable ASCOM_READINGS; it is read afresh
+' on every read, and a reading with no line throws, as a driver without that sensor does.
+Namespace DriverAccess
+    Public Class ObservingConditions
+        Public Sub New(ByVal ProgID As String)
+            Name = ProgID
+        End Sub
+
+        Public Property Connected As Boolean
+        Public ReadOnly Property Name As String
+
+        Public ReadOnly Property Temperature As Double
+            Get
+                Return Reading("Temperature")
+            End Get
+        End Property
+
+        Public ReadOnly Property SkyTemperature As Double
+            Get
+                Return Reading("SkyTemperature")
+            End Get
+        End Property
+
+        Public ReadOnly Property CloudCover As Double
+            Get
+                Return Reading("CloudCover")
+            End Get
+        End Property
+
+        Public ReadOnly Property WindSpeed As Double
+            Get
+                Return Reading("WindSpeed")
+            End Get
+        End Property
+
+        Public ReadOnly Property WindGust As Double
+            Get
+                Return Reading("WindGust")
+            End Get
+        End Property
+
+        Public ReadOnly Property Humidity As Double
+            Get
+                Return Reading("Humidity")
+            End Get
+        End Property
+
+        Public ReadOnly Property DewPoint As Double
+            Get
+                Return Reading("DewPoint")
+            End Get
+        End Property
+
+        Public ReadOnly Property RainRate As Double
+            Get
+                Return Reading("RainRate")
+            End Get
+        End Property
+
+        Public ReadOnly Property SkyBrightness As Double
+            Get
+                Return Reading("SkyBrightness")
+            End Get
+        End Property
+
+        Public ReadOnly Property Pressure As Double
+            Get
+                Return Reading("Pressure")
+            End Get
+        End Property
+
+        Private Function Reading(ByVal sensor As String) As Double
+            For Each line As String In File.ReadAllLines(Environment.GetEnvironmentVariable("ASCOM_READINGS"))
+                Dim pair() As String = line.Split("="c)
+                If pair.Length = 2 AndAlso pair(0).Trim() = sensor Then
+                    Return Double.Parse(pair(1).Trim(), CultureInfo.InvariantCulture)
+                End If
+            Next
+            Throw New NotImplementedException(sensor & " is not provided by " & Name)
+        End Function
+    End Class
+End Namespace
