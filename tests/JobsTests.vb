@@ -60,8 +60,12 @@ Public Class JobsTests
         Return offered
     End Function
 
-    Private Sub StartPolling(ByVal readingLines As String)
+    Private Sub WriteReadings(ByVal readingLines As String)
         File.WriteAllText(readings, readingLines.Replace("|", vbLf))
+    End Sub
+
+    Private Sub StartPolling(ByVal readingLines As String)
+        WriteReadings(readingLines)
         App.Forms.Form1.Show()
         Choose("Sim.Weather")
         Click("buttonConnect")
@@ -141,7 +145,7 @@ Public Class JobsTests
     Public Sub PollsAgainWhenTheCountdownReachesTheInterval()
         App.Forms.Form2.nmUpDnPoll.Value = 2
         StartPolling(AllReadings)
-        File.WriteAllText(readings, AllReadings.Replace("12.5", "13.5").Replace("|", vbLf))
+        WriteReadings(AllReadings.Replace("12.5", "13.5"))
         WaitForCountdown(1)
         Assert.That(Shown("labelAmbient"), [Is].EqualTo("12.5° C"))
         WaitForCountdown(2)
@@ -157,7 +161,7 @@ Public Class JobsTests
 
         App.Forms.Form2.ckbxDataFile.Checked = True
         App.Forms.Form1.Start()
-        File.WriteAllText(readings, AllReadings.Replace("12.5", "13.5").Replace("|", vbLf))
+        WriteReadings(AllReadings.Replace("12.5", "13.5"))
         App.Forms.Form1.Start()
         Dim lines() As String = File.ReadAllLines(dataFile)
         File.Delete(dataFile)
