@@ -79,7 +79,10 @@ Public Class Form1
            TimerPoll.Interval = 1000 'Set the system timer to generate an event every second
            TimerPoll.Enabled = True  'Enable the timer after frequency has been set
        Catch ex As Exception
-
+           MessageBox.Show(ex.Message, "SkyAlert Observing Conditions", MessageBoxButtons.OK, MessageBoxIcon.Error)
+           btnToggle = 0  'The driver could not be started, so the button offers Start again
+           buttonConnect.Text = "Start"
+           buttonChoose.Enabled = True
        End Try
    End Sub
 

@@ -120,6 +120,25 @@ Public Class JobsTests
     End Sub
 
     <Test>
+    Public Sub StartShowsWhyTheDriverDidNotConnectAndCanBeClickedAgain()
+        Dim message As Form = Nothing
+        File.Delete(readings)
+        App.Forms.Form1.Show()
+        Choose("Sim.Weather")
+        Answer(Sub(dialog)
+                   message = dialog
+                   dialog.Close()
+               End Sub)
+        Click("buttonConnect")
+        Assert.That(message, [Is].Not.Null)
+        Assert.That(Shown("buttonConnect"), [Is].EqualTo("Start"))
+        Assert.That(App.Forms.Form1.Controls("buttonChoose").Enabled, [Is].True)
+        WriteReadings(AllReadings)
+        Click("buttonConnect")
+        Assert.That(Shown("labelAmbient"), [Is].EqualTo("12.5° C"))
+    End Sub
+
+    <Test>
     Public Sub PauseStopsPollingAndStartResumesIt()
         StartPolling(AllReadings)
         Click("buttonConnect")

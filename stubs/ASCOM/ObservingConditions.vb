@@ -1,13 +1,27 @@
 ' Stands in for the ASCOM Platform's ObservingConditions driver access. The weather device is a text
 ' file of Name=value lines whose path is in the environment variable ASCOM_READINGS; it is read afresh
-' on every read, and a reading with no line throws, as a driver without that sensor does.
+' on every read, and a reading with no line throws, as a driver without that sensor does. Connecting
+' fails when that file is not there, as it does when the device does not answer.
 Namespace DriverAccess
     Public Class ObservingConditions
         Public Sub New(ByVal ProgID As String)
             Name = ProgID
         End Sub
 
+        Private isConnected As Boolean
+
         Public Property Connected As Boolean
+            Get
+                Return isConnected
+            End Get
+            Set(ByVal value As Boolean)
+                If value AndAlso Not File.Exists(Environment.GetEnvironmentVariable("ASCOM_READINGS")) Then
+                    Throw New IOException("The weather device of " & Name & " does not answer.")
+                End If
+                isConnected = value
+            End Set
+        End Property
+
         Public ReadOnly Property Name As String
 
         Public ReadOnly Property Temperature As Double
