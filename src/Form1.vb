@@ -55,8 +55,8 @@ Public Class Form1
        If btnToggle > 1 Then
            btnToggle = 0
            buttonConnect.Text = "Start"
-           ' Pausing only stops the timer. The driver stays connected, and obs is replaced by a
-           ' new instance on the next Start.
+           ' Pausing only stops the timer. The driver stays connected until the next Start, which
+           ' disconnects it and replaces obs with a new instance.
            TimerPoll.Enabled = False
            buttonChoose.Enabled = True
        Else
@@ -67,6 +67,10 @@ Public Class Form1
    End Sub
    Public Sub Begin()
        Try
+           If obs IsNot Nothing Then  'Release the driver of the previous Start before a new one is created
+               obs.Connected = False
+               obs.Dispose()
+           End If
            obs = New ObservingConditions(My.Settings.bwf)  'Create the Observing Conditions driver variable. It will be known globally and only once.
            obs.Connected = True  'Begin polling the driver. Connection to the some drivers is what starts the updating
            labelDriverId.Text = obs.Name   'Observing Conditions variables show the ASCOM driver name

@@ -24,6 +24,10 @@ Namespace DriverAccess
 
         Public ReadOnly Property Name As String
 
+        ''' <summary>Nothing is held open between reads, so there is nothing to release.</summary>
+        Public Sub Dispose()
+        End Sub
+
         Public ReadOnly Property Temperature As Double
             Get
                 Return Reading("Temperature")
