@@ -216,7 +216,7 @@ Public Class Form1
                End If
            End If
        Catch ex As Exception
-           'Do Nothing
+           Throw  'Hand the failure to the caller, which shows it
        End Try
 
    End Sub
