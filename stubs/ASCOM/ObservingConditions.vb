@@ -10,12 +10,18 @@ Namespace DriverAccess
 
         Private isConnected As Boolean
 
+        Private ReadOnly Property ReadingsFile As String
+            Get
+                Return Environment.GetEnvironmentVariable("ASCOM_READINGS")
+            End Get
+        End Property
+
         Public Property Connected As Boolean
             Get
                 Return isConnected
             End Get
             Set(ByVal value As Boolean)
-                If value AndAlso Not File.Exists(Environment.GetEnvironmentVariable("ASCOM_READINGS")) Then
+                If value AndAlso Not File.Exists(ReadingsFile) Then
                     Throw New IOException("The weather device of " & Name & " does not answer.")
                 End If
                 isConnected = value
@@ -89,7 +95,7 @@ Namespace DriverAccess
         End Property
 
         Private Function Reading(ByVal sensor As String) As Double
-            For Each line As String In File.ReadAllLines(Environment.GetEnvironmentVariable("ASCOM_READINGS"))
+            For Each line As String In File.ReadAllLines(ReadingsFile)
                 Dim pair() As String = line.Split("="c)
                 If pair.Length = 2 AndAlso pair(0).Trim() = sensor Then
                     Return Double.Parse(pair(1).Trim(), CultureInfo.InvariantCulture)
