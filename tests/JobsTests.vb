@@ -60,6 +60,17 @@ Public Class JobsTests
         Return offered
     End Function
 
+    ''' <summary>Runs action and closes the message box it shows; returns whether one was shown.</summary>
+    Private Function ShowsMessage(ByVal action As Action) As Boolean
+        Dim message As Form = Nothing
+        Answer(Sub(dialog)
+                   message = dialog
+                   dialog.Close()
+               End Sub)
+        action()
+        Return message IsNot Nothing
+    End Function
+
     Private Sub WriteReadings(ByVal readingLines As String)
         File.WriteAllText(readings, readingLines.Replace("|", vbLf))
     End Sub
@@ -121,16 +132,10 @@ Public Class JobsTests
 
     <Test>
     Public Sub StartShowsWhyTheDriverDidNotConnectAndCanBeClickedAgain()
-        Dim message As Form = Nothing
         File.Delete(readings)
         App.Forms.Form1.Show()
         Choose("Sim.Weather")
-        Answer(Sub(dialog)
-                   message = dialog
-                   dialog.Close()
-               End Sub)
-        Click("buttonConnect")
-        Assert.That(message, [Is].Not.Null)
+        Assert.That(ShowsMessage(Sub() Click("buttonConnect")), [Is].True)
         Assert.That(Shown("buttonConnect"), [Is].EqualTo("Start"))
         Assert.That(App.Forms.Form1.Controls("buttonChoose").Enabled, [Is].True)
         WriteReadings(AllReadings)
@@ -212,14 +217,8 @@ Public Class JobsTests
 
     <Test>
     Public Sub HelpContentsShowsWhyTheHelpPageDidNotOpen()
-        Dim message As Form = Nothing
         App.Forms.Form1.Show()
-        Answer(Sub(dialog)
-                   message = dialog
-                   dialog.Close()
-               End Sub)
-        App.Forms.Form1.ContentsToolStripMenuItem.PerformClick()
-        Assert.That(message, [Is].Not.Null)
+        Assert.That(ShowsMessage(AddressOf App.Forms.Form1.ContentsToolStripMenuItem.PerformClick), [Is].True)
     End Sub
 
     <Test>
