@@ -101,7 +101,7 @@ Public Class Form1
        End If
        ' Example: with an interval of 10 and tCounter at 3, this shows "Next update in 7
        ' seconds". Right after a poll, tCounter is 0 and it shows 10.
-       Label4.Text = "Next update in " & Math.Abs((tCounter) - (Form2.nmUpDnPoll.Value)) & " seconds"  'Display a countdown to the next update
+       Label4.Text = "Next update in " & Math.Abs(tCounter - Form2.nmUpDnPoll.Value) & " seconds"  'Display a countdown to the next update
    End Sub
 
    ''' <summary>
